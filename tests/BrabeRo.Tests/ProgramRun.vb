@@ -1,0 +1,64 @@
+Imports System.Diagnostics
+Imports System.Threading
+
+''' <summary>
+''' Runs BrabeRo.exe under Mono as the operator starts it, in a fresh working folder that holds drive
+''' C:, and reads what it writes there. Message boxes are answered with the keyboard (xdotool).
+''' </summary>
+Public Class ProgramRun
+    Implements IDisposable
+
+    Public ReadOnly Folder As String
+    Private Proc As Process
+
+    Public Sub New()
+        Folder = Path.Combine(Path.GetTempPath(), "brabero-" & Guid.NewGuid().ToString("N"))
+        For Each Name In {"Run Logs", "LAS Files", "LogPlotFiles"}
+            Directory.CreateDirectory(Path.Combine(Folder, "C:", Name))
+        Next
+    End Sub
+
+    Public Function CPath(ByVal Name As String) As String
+        Return Path.Combine(Folder, "C:", Name)
+    End Function
+
+    Public Sub Start()
+        Dim Exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BrabeRo.exe")
+        Dim Info As New ProcessStartInfo("mono", """" & Exe & """") With {.WorkingDirectory = Folder, .UseShellExecute = False}
+        Info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Proc = Process.Start(Info)
+    End Sub
+
+    Public Shared Sub PressKey(ByVal Key As String)
+        Using p = Process.Start(New ProcessStartInfo("xdotool", "key --clearmodifiers " & Key) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>The run log's text, "" before it exists.</summary>
+    Public Function RunLog() As String
+        Dim Logs = Directory.GetFiles(CPath("Run Logs"))
+        If Logs.Length = 0 Then Return ""
+        Using r As New StreamReader(New FileStream(Logs(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            Return r.ReadToEnd()
+        End Using
+    End Function
+
+    ''' <summary>Waits for the run log to hold Text, pressing Return on any message box meanwhile.</summary>
+    Public Function WaitForLog(ByVal Text As String, Optional ByVal Seconds As Integer = 60) As String
+        Dim Deadline = Date.Now.AddSeconds(Seconds)
+        Do Until RunLog().Contains(Text) OrElse Date.Now > Deadline OrElse Proc.HasExited
+            Thread.Sleep(1000)
+            If Not RunLog().Contains(Text) Then PressKey("Return")
+        Loop
+        Return RunLog()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Proc IsNot Nothing AndAlso Not Proc.HasExited Then Proc.Kill()
+        Try
+            Directory.Delete(Folder, True)
+        Catch
+        End Try
+    End Sub
+End Class

@@ -23,6 +23,7 @@ Partial Class StartJobForm
         Me.UnitNumberTextBox = New System.Windows.Forms.TextBox
         Me.WirelineOperatorLabel = New System.Windows.Forms.Label
         Me.WirelineOperatorTextBox = New System.Windows.Forms.TextBox
+        Me.StartButton = New System.Windows.Forms.Button
         Me.ExitButton = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -60,12 +61,24 @@ Partial Class StartJobForm
         Me.WirelineOperatorTextBox.Size = New System.Drawing.Size(236, 30)
         Me.WirelineOperatorTextBox.TabIndex = 3
         '
+        'StartButton
+        '
+        Me.StartButton.BackColor = System.Drawing.SystemColors.Control
+        Me.StartButton.Font = New System.Drawing.Font("Arial Black", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StartButton.ForeColor = System.Drawing.Color.Green
+        Me.StartButton.Location = New System.Drawing.Point(64, 140)
+        Me.StartButton.Name = "StartButton"
+        Me.StartButton.Size = New System.Drawing.Size(128, 60)
+        Me.StartButton.TabIndex = 9
+        Me.StartButton.Text = "START JOB"
+        Me.StartButton.UseVisualStyleBackColor = False
+        '
         'ExitButton
         '
         Me.ExitButton.BackColor = System.Drawing.SystemColors.Control
         Me.ExitButton.Font = New System.Drawing.Font("Arial Black", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ExitButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.ExitButton.Location = New System.Drawing.Point(146, 140)
+        Me.ExitButton.Location = New System.Drawing.Point(228, 140)
         Me.ExitButton.Name = "ExitButton"
         Me.ExitButton.Size = New System.Drawing.Size(128, 60)
         Me.ExitButton.TabIndex = 4
@@ -83,6 +96,7 @@ Partial Class StartJobForm
         Me.Controls.Add(Me.UnitNumberTextBox)
         Me.Controls.Add(Me.WirelineOperatorLabel)
         Me.Controls.Add(Me.WirelineOperatorTextBox)
+        Me.Controls.Add(Me.StartButton)
         Me.Controls.Add(Me.ExitButton)
         Me.Name = "StartJobForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -95,5 +109,6 @@ Partial Class StartJobForm
     Friend WithEvents UnitNumberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents WirelineOperatorLabel As System.Windows.Forms.Label
     Friend WithEvents WirelineOperatorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StartButton As System.Windows.Forms.Button
     Friend WithEvents ExitButton As System.Windows.Forms.Button
 End Class

@@ -20,6 +20,7 @@ Partial Class TensionZeroForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TensionBox = New System.Windows.Forms.TextBox
+        Me.ZeroButton = New System.Windows.Forms.Button
         Me.ExitButton = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -33,12 +34,24 @@ Partial Class TensionZeroForm
         Me.TensionBox.ReadOnly = True
         Me.TensionBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
+        'ZeroButton
+        '
+        Me.ZeroButton.BackColor = System.Drawing.SystemColors.Control
+        Me.ZeroButton.Font = New System.Drawing.Font("Arial Black", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ZeroButton.ForeColor = System.Drawing.Color.Green
+        Me.ZeroButton.Location = New System.Drawing.Point(24, 106)
+        Me.ZeroButton.Name = "ZeroButton"
+        Me.ZeroButton.Size = New System.Drawing.Size(128, 60)
+        Me.ZeroButton.TabIndex = 9
+        Me.ZeroButton.Text = "TENSION ZERO"
+        Me.ZeroButton.UseVisualStyleBackColor = False
+        '
         'ExitButton
         '
         Me.ExitButton.BackColor = System.Drawing.SystemColors.Control
         Me.ExitButton.Font = New System.Drawing.Font("Arial Black", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ExitButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.ExitButton.Location = New System.Drawing.Point(96, 106)
+        Me.ExitButton.Location = New System.Drawing.Point(168, 106)
         Me.ExitButton.Name = "ExitButton"
         Me.ExitButton.Size = New System.Drawing.Size(128, 60)
         Me.ExitButton.TabIndex = 1
@@ -53,6 +66,7 @@ Partial Class TensionZeroForm
         Me.ClientSize = New System.Drawing.Size(320, 190)
         Me.ControlBox = False
         Me.Controls.Add(Me.TensionBox)
+        Me.Controls.Add(Me.ZeroButton)
         Me.Controls.Add(Me.ExitButton)
         Me.Name = "TensionZeroForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -62,5 +76,6 @@ Partial Class TensionZeroForm
 
     End Sub
     Friend WithEvents TensionBox As System.Windows.Forms.TextBox
+    Friend WithEvents ZeroButton As System.Windows.Forms.Button
     Friend WithEvents ExitButton As System.Windows.Forms.Button
 End Class

@@ -9,7 +9,7 @@ Imports System.Threading
 
 Module Program
     ' Commands that are one bare letter; every other command ends with a carriage return.
-    Const BareCommands As String = "nKrR*tuTebBiID"
+    Const BareCommands As String = "nKrR*tuTEebBiIDz"
     ' Wheel sizes in feet chosen by W0 to W5.
     ReadOnly PresetWheels() As String = {"2.0000", "3.0000", "4.0000", "2.0505", "4.1010", "3.9670"}
 
@@ -18,6 +18,8 @@ Module Program
     Dim DepthFeet As Double
     Dim SpeedFeet As Double
     Dim TensionPounds As Double
+    ' The raw tension that "z" took as zero.
+    Dim TensionZeroPounds As Double
     Dim Pressure1Counts, Pressure2Counts As Integer
     Dim TestShutdown As Boolean
     Dim LastMove As Date = Date.Now
@@ -70,8 +72,12 @@ Module Program
         LastMove = Now
     End Sub
 
+    Function ReportedTension() As Double
+        Return TensionPounds - TensionZeroPounds
+    End Function
+
     Function ShutDown() As Boolean
-        Return TestShutdown OrElse TensionPounds >= Num(Settings("CP")) OrElse
+        Return TestShutdown OrElse ReportedTension() >= Num(Settings("CP")) OrElse
             (Settings("CU") = "1" AndAlso DepthFeet > Num(Settings("CV")))
     End Function
 
@@ -87,7 +93,7 @@ Module Program
         Dim Units As String = If(Meters, If(Kilograms, "M", "F"), If(Kilograms, "G", "E"))
         Dim Depth As Double = If(Meters, DepthFeet * 0.3048, DepthFeet)
         Dim Speed As Double = Math.Abs(If(Meters, SpeedFeet * 0.3048, SpeedFeet))
-        Dim Tension As Double = If(Kilograms, TensionPounds * 0.4535924, TensionPounds)
+        Dim Tension As Double = If(Kilograms, ReportedTension() * 0.4535924, ReportedTension())
         Dim Direction As String = If(SpeedFeet > 0, "D", If(SpeedFeet < 0, "U", "S"))
         Dim Line As New StringBuilder()
         Line.Append(Units).Append(" ").Append(Direction).Append(If(ShutDown(), "s", " "))
@@ -151,6 +157,9 @@ Module Program
             Case "K" : Settings("CU") = If(Settings("CU") = "1", "0", "1")
             Case "R" : TestShutdown = True
             Case "r" : TestShutdown = False
+            Case "U" : Settings("CN") = Value
+            Case "O" : Settings("CO") = Value
+            Case "z" : TensionZeroPounds = TensionPounds
             Case "v", "M", "(" : Settings(Letter) = Value
             Case "~" : RestoreDefaults()
         End Select

@@ -1,12 +1,50 @@
 ''' <summary>
-''' Start Job opens the job's LAS file, the main window fills it from the board's polls, End Job closes it.
+''' The files a job writes: the LogPlot files, with the header from the LogPlot header form and a row
+''' a second, and the LAS file that Start Job opens and End Job closes. End Job also closes the time
+''' file, so the tests run in the order of their names.
 ''' </summary>
-<Collection("Board link")>
+<Collection("Board link"), TestCaseOrderer("BrabeRo.Tests.ByName", "BrabeRo.Tests")>
 Public Class JobTests
     Private ReadOnly Program As StartedProgram
 
     Public Sub New(ByVal Program As StartedProgram)
         Me.Program = Program
+    End Sub
+
+    Private Function StartLogPlot(ByVal Button As Windows.Forms.Button, ByVal PlotFile As String) As String()
+        StartedProgram.SetupMenuClick(Button)
+        StartedProgram.Confirm(True)
+        StartedProgram.Answer(LogPlotHeaderMenu, Sub()
+                                                     LogPlotHeaderMenu.CompanyTextBox.Text = "Acme"
+                                                     LogPlotHeaderMenu.WellTextBox.Text = "W-1"
+                                                     LogPlotHeaderMenu.RemarksTextBox.Text = "test"
+                                                 End Sub, LogPlotHeaderMenu.OKButton)
+        StartedProgram.CloseSetupMenu()
+        Dim FileName = Path.Combine(Program.Folder, PlotFile.Replace("\", "/"))
+        ' The first row comes with the header; the main window adds one a second.
+        StartedProgram.WaitFor(Function() StartedProgram.ReadOpenFile(FileName).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Length >= 8, 20)
+        Dim Started = File.ReadAllText(Path.Combine(Program.Folder, "started-programs.txt"))
+        Assert.Contains("/Antares/LogPlot/Bin/LogPlot.exe /File:" & PlotFile & " /Template:C:\Antares\LogPlot\Templates\FP.PlotTemplate", Started)
+        Return StartedProgram.ReadOpenFile(FileName).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Public Sub LogPlotByDepthWritesTheHeaderAndRows()
+        Dim Lines = StartLogPlot(SetupMenu.LogPlotDepthButton, DepthFileName)
+        Assert.Equal({"# Company: Acme", "# Well: W-1", "# Remarks: test"}, Lines.Take(3))
+        Assert.Equal({"Depth Time Speed Tension", "ft s ft/min lbs"}, Lines.Skip(4).Take(2))
+        Assert.Matches("^ *[0-9.]+ +1 +[0-9.]+ +-?\d+$", Lines(6))
+        Assert.Matches("^ *[0-9.]+ +2 +[0-9.]+ +-?\d+$", Lines(7))
+        Assert.Contains(DepthFileName & " Start Depth LogPlot Command By Hoist Panel Operator - LogPlot File Created", Program.RunLog())
+    End Sub
+
+    <Fact>
+    Public Sub LogPlotByTimeWritesTheHeaderAndRows()
+        Dim Lines = StartLogPlot(SetupMenu.LogPlotTimeButton, TimeFileName)
+        Assert.Equal({"# Company: Acme", "# Well: W-1", "# Remarks: test"}, Lines.Take(3))
+        Assert.Equal({"Time Depth Speed Tension", "s ft ft/min lbs"}, Lines.Skip(4).Take(2))
+        Assert.Matches("^ 1 +[0-9.]+ +[0-9.]+ +-?\d+$", Lines(6))
+        Assert.Matches("^ 2 +[0-9.]+ +[0-9.]+ +-?\d+$", Lines(7))
     End Sub
 
     <Fact>

@@ -31,6 +31,10 @@ Public Class StartedProgram
                                                     End Sub
         BoardProcess.BeginOutputReadLine()
         WaitFor(Function() BoardSaid("Board ready"), 20)
+        ' The host-program stand-in where Mono runs LogPlot, Acrobat Reader and the on-screen keyboard.
+        For Each HostProgram In {"/Antares/LogPlot/Bin/LogPlot.exe", "/program files/adobe/acrobat 7.0/reader/acrord32.exe", "/Windows/System32/osk.exe"}
+            Process.Start(New ProcessStartInfo("install", "-D -m 755 """ & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "hostprogram") & """ """ & HostProgram & """") With {.UseShellExecute = False}).WaitForExit()
+        Next
         Environment.CurrentDirectory = Folder
         ' The module's forms are made on the UI thread, which touches them first.
         Dim Made As New ManualResetEventSlim()

@@ -9,13 +9,10 @@ Imports System.Threading
 Public Class Rs232
     Public Enum DataParity
         Parity_None = Parity.None
-        Parity_Odd = Parity.Odd
-        Parity_Even = Parity.Even
     End Enum
 
     Public Enum DataStopBit
         StopBit_1 = StopBits.One
-        StopBit_2 = StopBits.Two
     End Enum
 
     ' How long Read waits for the bytes asked for, in milliseconds.

@@ -45,6 +45,6 @@ Public Class BoardLinkTests
         StartedProgram.EnterValue("1500")
         StartedProgram.CloseSetupMenu()
         Assert.Equal("1500", StartedProgram.AskBoard("CL", 7))
-        Assert.Contains("1500 Set Encoder Pulses Per Revolution Command By Hoist Panel Operator", Program.RunLog())
+        Assert.Matches("1500 +Set Encoder Pulses Per Revolution Command By Hoist Panel Operator", Program.RunLog())
     End Sub
 End Class

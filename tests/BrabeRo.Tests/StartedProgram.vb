@@ -53,7 +53,8 @@ Public Class StartedProgram
     Public Shared Sub WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Double = 10)
         Dim Deadline = Date.Now.AddSeconds(Seconds)
         Do Until Condition()
-            If Date.Now > Deadline Then Throw New TimeoutException("Condition not met in " & Seconds & " s")
+            If Date.Now > Deadline Then Throw New TimeoutException("Condition not met in " & Seconds & " s; open: " &
+                String.Join(", ", CType(MainMenu.Invoke(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.Text).ToArray()), String())))
             Thread.Sleep(50)
         Loop
     End Sub
@@ -67,19 +68,68 @@ Public Class StartedProgram
         MainMenu.Invoke(Work)
     End Sub
 
+    ' The clicks whose handlers are still running, the latest last.
+    Private Shared ReadOnly Running As New List(Of ManualResetEventSlim)
+
     ''' <summary>Clicks a button the way the operator does, without waiting for a dialog it opens.</summary>
     Public Shared Sub Click(ByVal Target As Button)
-        MainMenu.BeginInvoke(New Action(AddressOf Target.PerformClick))
+        Dim Done As New ManualResetEventSlim()
+        SyncLock Running
+            Running.Add(Done)
+        End SyncLock
+        MainMenu.BeginInvoke(New Action(Sub()
+                                            Try
+                                                Target.PerformClick()
+                                            Finally
+                                                SyncLock Running
+                                                    Running.Remove(Done)
+                                                End SyncLock
+                                                Done.Set()
+                                            End Try
+                                        End Sub))
+    End Sub
+
+    Private Shared Function VisibleForms() As Form()
+        Return Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Leaves the dialog now showing with Leave, then waits for the handler that opened it (the
+    ''' latest click still running) to finish with the answer, or to open its next dialog.
+    ''' </summary>
+    Private Shared Sub LeaveAndWait(ByVal Leave As Action)
+        Dim Handler As ManualResetEventSlim
+        SyncLock Running
+            Handler = If(Running.Count > 0, Running(Running.Count - 1), New ManualResetEventSlim(True))
+        End SyncLock
+        Dim Before = VisibleForms()
+        Ui(Leave)
+        WaitFor(Function() Handler.IsSet OrElse VisibleForms().Except(Before).Any())
     End Sub
 
     ''' <summary>Waits for a dialog to show, fills it in and leaves it with one of its own buttons.</summary>
     Public Shared Sub Answer(ByVal Dialog As Form, ByVal Fill As Action, ByVal Leave As Button)
         WaitFor(Function() Ui(Function() Dialog.Visible))
-        Ui(Sub()
-               Fill()
-               Leave.PerformClick()
-           End Sub)
-        WaitFor(Function() Not Ui(Function() Dialog.Visible))
+        LeaveAndWait(Sub()
+                         Fill()
+                         Leave.PerformClick()
+                     End Sub)
+    End Sub
+
+    ''' <summary>A part of the main window's tension gauge, such as ArcScaleComponent1 (the designer keeps them private).</summary>
+    Public Shared Function GaugePart(ByVal Name As String) As Object
+        Return Ui(Function() GetType(MenuForm).GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(MainMenu))
+    End Function
+
+    ''' <summary>Waits for a dialog to show.</summary>
+    Public Shared Sub Shown(ByVal Dialog As Form)
+        WaitFor(Function() Ui(Function() Dialog.Visible))
+    End Sub
+
+    ''' <summary>Leaves a dialog with one of its buttons.</summary>
+    Public Shared Sub Leave(ByVal Dialog As Form, ByVal Button As Button)
+        Answer(Dialog, Sub()
+                       End Sub, Button)
     End Sub
 
     ''' <summary>Answers the Yes/No confirmation dialog.</summary>
@@ -88,9 +138,23 @@ Public Class StartedProgram
                         End Sub, If(Yes, Respond.YesButton, Respond.NoButton))
     End Sub
 
-    ''' <summary>Types a value on the InputDataForm keypad's text and presses OK.</summary>
+    ''' <summary>Types a value on the InputDataForm keypad, a key a character, and presses OK.</summary>
     Public Shared Sub EnterValue(ByVal Value As String)
-        Answer(GetInput, Sub() GetInput.NewValue.Text = Value, GetInput.OKButton)
+        Answer(GetInput, Sub()
+                             For Each c In Value
+                                 GetInput.Controls.OfType(Of Button)().First(Function(Key) Key.Text = c).PerformClick()
+                             Next
+                         End Sub, GetInput.OKButton)
+    End Sub
+
+    ''' <summary>Waits for a message box with this caption and leaves it with its button.</summary>
+    Public Shared Sub Notice(ByVal Caption As String)
+        Dim Box As Form = Nothing
+        WaitFor(Function() Ui(Function()
+                                  Box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Text.Trim() = Caption)
+                                  Return Box IsNot Nothing
+                              End Function))
+        LeaveAndWait(Sub() Box.Controls.OfType(Of Button)().First().PerformClick())
     End Sub
 
     ''' <summary>A line typed on the board stand-in's standard input, such as "tension 2500".</summary>
@@ -98,6 +162,18 @@ Public Class StartedProgram
         BoardProcess.StandardInput.WriteLine(Line)
         BoardProcess.StandardInput.Flush()
         WaitFor(Function() BoardSaid("ok " & Line))
+    End Sub
+
+    ''' <summary>The commands the board has taken, in order.</summary>
+    Public Function Commands() As String()
+        SyncLock BoardOutput
+            Return BoardOutput.ToString().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.StartsWith("command ")).Select(Function(l) l.Substring(8)).ToArray()
+        End SyncLock
+    End Function
+
+    ''' <summary>Waits for the board to take Expected after the first Mark commands.</summary>
+    Public Sub WaitForCommand(ByVal Mark As Integer, ByVal Expected As String)
+        WaitFor(Function() Commands().Skip(Mark).Contains(Expected))
     End Sub
 
     Public Function BoardSaid(ByVal Text As String) As Boolean

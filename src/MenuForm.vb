@@ -440,7 +440,7 @@ Public Class MenuForm
                         StopWatchTime = StopWatchTime + 1
                         If StopWatchTime >= 3600 Then
                             StopWatchHourCalc = Fix(StopWatchTime / 3600)
-                            StopWatchHour = Str(StopWatchHourCalc)
+                            StopWatchHour = Str(StopWatchHourCalc).Trim
                             StopWatchMinCalc = Fix((StopWatchTime - ((StopWatchHourCalc * 3600))) / 60)
                         Else
                             StopWatchHourCalc = 0
@@ -448,21 +448,21 @@ Public Class MenuForm
                             StopWatchMinCalc = Fix(StopWatchTime / 60)
                         End If
                         If StopWatchMinCalc >= 10 Then
-                            StopWatchMin = Str(StopWatchMinCalc)
+                            StopWatchMin = Str(StopWatchMinCalc).Trim
                         ElseIf StopWatchMinCalc = 0 Then
                             StopWatchMin = "00"
                         Else
-                            StopWatchMin = "0" & Str(StopWatchMinCalc)
+                            StopWatchMin = "0" & Str(StopWatchMinCalc).Trim
                         End If
                         'end of code to make minute value in stopwatch timer two positions
                         'start of code to make second value in stopwatch timer two positions
                         StopWatchSecCalc = Fix(StopWatchTime - ((StopWatchHourCalc * 3600)) - (StopWatchMinCalc * 60))
                         If StopWatchSecCalc >= 10 Then
-                            StopWatchSec = Str(StopWatchSecCalc)
+                            StopWatchSec = Str(StopWatchSecCalc).Trim
                         ElseIf StopWatchSecCalc = 0 Then
                             StopWatchSec = "00"
                         Else
-                            StopWatchSec = "0" & Str(StopWatchSecCalc)
+                            StopWatchSec = "0" & Str(StopWatchSecCalc).Trim
                         End If
                         MainMenu.StopWatchLabe1.Text = StopWatchHour & ":" & StopWatchMin & ":" & StopWatchSec
                     End If

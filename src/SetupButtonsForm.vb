@@ -560,7 +560,7 @@ Public Class SetupButtonsForm
 
         ' Val gives 0 for empty or non-numeric text, so a DEPTH that does not parse also passes
         ' the zero-depth test.
-        If Val(DEPTH) = 0 And Val(TENSION) < 1000 Then
+        If Val(DEPTH) = 0 And Val(TENSION) < 200 Then
 
             CalibrateTension.ShowDialog()
 

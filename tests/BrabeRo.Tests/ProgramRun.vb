@@ -29,11 +29,43 @@ Public Class ProgramRun
         Proc = Process.Start(Info)
     End Sub
 
+    ''' <summary>Presses a key with the pointer at the screen's middle, over the message boxes.</summary>
     Public Shared Sub PressKey(ByVal Key As String)
-        Using p = Process.Start(New ProcessStartInfo("xdotool", "key --clearmodifiers " & Key) With {.UseShellExecute = False})
+        Dim Screen() As String
+        Using p = Process.Start(New ProcessStartInfo("xdotool", "getdisplaygeometry") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Screen = p.StandardOutput.ReadToEnd().Split()
+        End Using
+        Using p = Process.Start(New ProcessStartInfo("xdotool", "mousemove " & CInt(Screen(0)) \ 2 & " " & CInt(Screen(1)) \ 2 & " key --clearmodifiers " & Key) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
     End Sub
+
+    ''' <summary>Clicks the screen at X, Y (the program's windows sit at the screen's corner).</summary>
+    Public Shared Sub ClickAt(ByVal X As Integer, ByVal Y As Integer)
+        Using p = Process.Start(New ProcessStartInfo("xdotool", "mousemove " & X & " " & Y & " click 1") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>Waits until a window with this title is shown, or, with Shown False, gone.</summary>
+    Public Shared Sub WaitForWindow(ByVal Title As String, Optional ByVal Shown As Boolean = True)
+        Dim Deadline = Date.Now.AddSeconds(30)
+        Do
+            Using p = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^" & Title & "$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If (p.ExitCode = 0) = Shown Then Return
+            End Using
+            If Date.Now > Deadline Then Throw New TimeoutException(Title)
+            Thread.Sleep(300)
+        Loop
+    End Sub
+
+    Public ReadOnly Property Ended As Boolean
+        Get
+            Return Proc.WaitForExit(0)
+        End Get
+    End Property
 
     ''' <summary>The run log's text, "" before it exists.</summary>
     Public Function RunLog() As String

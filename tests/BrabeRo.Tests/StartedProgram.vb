@@ -217,6 +217,8 @@ Public Class StartedProgram
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The window stays out of the way of the programs that the other tests start.
+        Ui(Sub() MainMenu.Location = New Point(-2000, -2000))
         For Each p In {BoardProcess, Link}
             If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
         Next

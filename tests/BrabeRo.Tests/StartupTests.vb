@@ -33,4 +33,26 @@ Public Class StartupTests
             Assert.Contains("BAR Units For Pressure 2 Retrieved From Hoistman.Dat File", Log)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ExitAnsweredNoKeepsRunningAndYesSavesTheSettings()
+        Using Run As New ProgramRun()
+            Run.Start()
+            Run.WaitForLog("Time    Unit Dir Depth Speed Tension Pressure1 Pressure2")
+            ProgramRun.WaitForWindow("Contoso Hoist Systems")
+            ProgramRun.ClickAt(181, 422)
+            ProgramRun.WaitForWindow("Response Required")
+            ProgramRun.ClickAt(406, 121)
+            ProgramRun.WaitForWindow("Response Required", False)
+            Threading.Thread.Sleep(1000)
+            Assert.False(Run.Ended)
+            Assert.False(File.Exists(Run.CPath("HOISTMAN.DAT")))
+            ProgramRun.ClickAt(181, 422)
+            ProgramRun.WaitForWindow("Response Required")
+            ProgramRun.ClickAt(190, 121)
+            StartedProgram.WaitFor(Function() Run.Ended, 20)
+            Assert.StartsWith("""200"",""4000"",""5"",", File.ReadAllText(Run.CPath("HOISTMAN.DAT")))
+            Assert.Contains("Hoistman Log Ends On: ", Run.RunLog())
+        End Using
+    End Sub
 End Class

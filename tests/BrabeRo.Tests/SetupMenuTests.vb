@@ -37,16 +37,22 @@ Public Class SetupMenuTests
     <Fact>
     Public Sub HeadTypeSetsTheHeadItsWheelAndItsLineSizeDialog()
         Dim Mark = Program.Commands().Length
-        ChooseHead(SetHeadType.Head5KRadioButton, "j")
+        ' Line Size opens the head's own dialog, at the head's default line.
+        For Each Head In {New With {.Button = SetHeadType.Head5KRadioButton, .Command = "j", .Dialog = CType(SetLineSize5K, Form)},
+                          New With {.Button = SetHeadType.HeadMakoRadioButton, .Command = "m", .Dialog = CType(SetLineSizeMako, Form)},
+                          New With {.Button = SetHeadType.Head3KRadioButton, .Command = "w", .Dialog = CType(SetLineSize3K, Form)},
+                          New With {.Button = SetHeadType.HeadMegaRadioButton, .Command = "f", .Dialog = CType(SetLineSize, Form)},
+                          New With {.Button = SetHeadType.HeadHydRadioButton, .Command = "s", .Dialog = CType(SetLineSize, Form)}}
+            ChooseHead(Head.Button, Head.Command)
+            SetupMenuClick(SetupMenu.LineSizeButton)
+            Leave(Head.Dialog, Head.Dialog.Controls.Find("ExitButton", True).OfType(Of Button)().First())
+        Next
+        Assert.True(Ui(Function() SetLineSize5K.Line516Button.Checked AndAlso SetLineSizeMako.Line108Button.Checked AndAlso SetLineSize3K.Button7_32.Checked))
+        ' The 5K took the 2 ft wheel; HYD_SL, chosen last, keeps its 4 ft wheel.
         Program.WaitForCommand(Mark, "W0")
         Assert.Equal("2.0000", AskBoard("CI", 7))
-        Assert.Equal("4", AskBoard("Ca", 1))
-        Assert.Equal("2 Ft.", WheelSize)
-        ' Line Size now opens the 5K dialog, at the 5K's default line.
-        SetupMenuClick(SetupMenu.LineSizeButton)
-        Shown(SetLineSize5K)
-        Assert.True(Ui(Function() SetLineSize5K.Line516Button.Checked))
-        Leave(SetLineSize5K, SetLineSize5K.ExitButton)
+        Assert.Equal("6", AskBoard("Ca", 1))
+        Assert.Equal("4 Ft.", WheelSize)
         ' Head Other takes the universal wheel, and has no Line Size dialog.
         ChooseHead(SetHeadType.HeadOtherRadioButton, "h")
         Program.WaitForCommand(Mark, "W5")

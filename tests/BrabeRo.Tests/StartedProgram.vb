@@ -54,7 +54,7 @@ Public Class StartedProgram
         Dim Deadline = Date.Now.AddSeconds(Seconds)
         Do Until Condition()
             If Date.Now > Deadline Then Throw New TimeoutException("Condition not met in " & Seconds & " s; open: " &
-                String.Join(", ", CType(MainMenu.Invoke(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.Text).ToArray()), String())))
+                Ui(Function() String.Join(", ", VisibleForms().Select(Function(f) f.Text))))
             Thread.Sleep(50)
         Loop
     End Sub

@@ -18,7 +18,7 @@ Public Class HelpForm
     End Sub
 
     Private Sub ManualButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualButton.Click
-        Process.Start("c:\program files\adobe\acrobat 7.0\reader\acrord32.exe", "c:\MANUAL.pdf")
+        Process.Start("c:\program files\adobe\acrobat 7.0\reader\acrord32.exe", Chr(&H22) & "c:\MANUAL.pdf" & Chr(&H22))
     End Sub
 
     Private Sub AboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutButton.Click

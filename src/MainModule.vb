@@ -1051,30 +1051,7 @@ DontConvert2:
                 j = j + 1
             Loop Until j = MaxTries Or A <> "-1"
 
-            j = 0
-            ' The board sends the surface alarm in feet. For meters it is multiplied by 0.3048
-            ' and rounded, so 100 ft gives 30.48 and then 30. Str adds a leading space to
-            ' positive numbers, so the label shows " 30".
-            Do
-                A = GetParameters("CB", 7)
-                If A <> "-1" Then
-                    If DepthUnits = "M" Then
-                        SurfaceAlarm = Str(Math.Round(Val(A) * 0.3048)) 'in Mt (1 ft = .3048 mt)
-                        Command_Description = "Surface Alarm In Meters From Acquisition Board"
-                    Else
-                        SurfaceAlarm = A 'in FT
-                        Command_Description = "Surface Alarm In Feet From Acquisition Board"
-                    End If
-                    MainMenu.SurfaceAlarmLabel.Text = "Surface Alarm: " & SurfaceAlarm
-                    Try
-                        PrintLine(FileHandle, TimeString & " " & SurfaceAlarm & " " & Command_Description)
-                    Catch
-                        MsgBox("Error Appending To Hoistman Log File")
-                    Finally
-                    End Try
-                End If
-                j = j + 1
-            Loop Until j = MaxTries Or A <> "-1"
+            Call GetDepthAlarms()
 
             ' Tension units must be set before the CP and CT shutdown values are converted.
             ' Any reply other than "0", including a failed read, selects pounds.
@@ -1099,79 +1076,7 @@ DontConvert2:
                 j = j + 1
             Loop Until j = MaxTries Or A <> "-1"
 
-            j = 0
-            Do
-                ' The board sends tension shutdown in pounds. For example, 2000 lb × 0.4535924
-                ' = 907.18, which rounds to 907 kg, the same as the metric default.
-                A = GetParameters("CP", 7)
-                If A <> "-1" Then
-                    If TensionUnits = "K" Then
-                        TensionSD = Str(Math.Round(Val(A) * 0.4535924)) 'in Kgs (1 lb = .4535924 kgs)
-                        Command_Description = "Tension Shutdown In Kilograms From Acquisition Board"
-                    Else
-                        TensionSD = A 'in Lbs
-                        Command_Description = "Tension Shutdown In Pounds From Acquisition Board"
-                    End If
-                    MainMenu.TensionSDLabel.Text = "Tension Shutdown Alarm: " & TensionSD
-                End If
-                ' When the read fails, this line logs TensionSD as it was before, that is, the
-                ' default value.
-                Try
-                    PrintLine(FileHandle, TimeString & " " & TensionSD & " " & Command_Description)
-                Catch
-                    MsgBox("Error Appending To Hoistman Log File")
-                Finally
-                End Try
-                j = j + 1
-            Loop Until j = MaxTries Or A <> "-1"
-
-            j = 0
-            Do
-                ' For example, a differential shutdown of 750 lb × 0.4535924 = 340.19 rounds
-                ' to 340 kg, the same as the metric default.
-                A = GetParameters("CT", 7)
-                If A <> "-1" Then
-                    If TensionUnits = "K" Then
-                        DeltaTensionSD = Str(Math.Round(Val(A) * 0.4535924)) 'in Kgs (1 lb = .4535924 kgs)
-                        Command_Description = "Diff Tension Shutdown In Kilograms From Acquisition Board"
-                    Else
-                        DeltaTensionSD = A 'in Lbs
-                        Command_Description = "Diff Tension Shutdown In Pounds From Acquisition Board"
-                    End If
-                    MainMenu.DiffTensionSDLabel.Text = "Diff Tension Shutdown Alarm: " & DeltaTensionSD
-                End If
-                Try
-                    PrintLine(FileHandle, TimeString & " " & DeltaTensionSD & " " & Command_Description)
-                Catch
-                    MsgBox("Error Appending To Hoistman Log File")
-                Finally
-                End Try
-                j = j + 1
-            Loop Until j = MaxTries Or A <> "-1"
-
-            j = 0
-            Do
-                ' For example, a max depth of 30000 ft × 0.3048 = 9144 m, the same as the
-                ' metric default.
-                A = GetParameters("CV", 7)
-                If A <> "-1" Then
-                    If DepthUnits = "M" Then
-                        MaxDepthAlarm = Str(Math.Round(Val(A) * 0.3048)) 'in Mt (1 ft = .3048 mt)
-                        Command_Description = "Maximum Depth Alarm In Meters From Acquisition Board"
-                    Else
-                        MaxDepthAlarm = A 'in FT
-                        Command_Description = "Maximum Depth Alarm In Feet From Acquisition Board"
-                    End If
-                    MainMenu.MaxDepthAlarmLabel.Text = "Max Depth Alarm: " & MaxDepthAlarm
-                End If
-                Try
-                    PrintLine(FileHandle, TimeString & " " & MaxDepthAlarm & " " & Command_Description)
-                Catch
-                    MsgBox("Error Appending To Hoistman Log File")
-                Finally
-                End Try
-                j = j + 1
-            Loop Until j = MaxTries Or A <> "-1"
+            Call GetTensionShutdowns()
 
             j = 0
             Do
@@ -1335,6 +1240,127 @@ DontConvert2:
             Catch excT As Exception
             End Try
             oCP.ClearBothBuffers()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' This reads the surface and max depth alarms, which the board keeps in feet, in the
+    ''' display's depth units. GetParametersCaller and a depth unit change call it.
+    ''' </summary>
+    Public Sub GetDepthAlarms()
+        Dim A As String = ""
+        Dim j As Integer = 0
+        Dim MaxTries As Integer = 10
+        If CommPortOpen Then
+            j = 0
+            ' The board sends the surface alarm in feet. For meters it is multiplied by 0.3048
+            ' and rounded, so 100 ft gives 30.48 and then 30. Str adds a leading space to
+            ' positive numbers, so the label shows " 30".
+            Do
+                A = GetParameters("CB", 7)
+                If A <> "-1" Then
+                    If DepthUnits = "M" Then
+                        SurfaceAlarm = Str(Math.Round(Val(A) * 0.3048)) 'in Mt (1 ft = .3048 mt)
+                        Command_Description = "Surface Alarm In Meters From Acquisition Board"
+                    Else
+                        SurfaceAlarm = A 'in FT
+                        Command_Description = "Surface Alarm In Feet From Acquisition Board"
+                    End If
+                    MainMenu.SurfaceAlarmLabel.Text = "Surface Alarm: " & SurfaceAlarm
+                    Try
+                        PrintLine(FileHandle, TimeString & " " & SurfaceAlarm & " " & Command_Description)
+                    Catch
+                        MsgBox("Error Appending To Hoistman Log File")
+                    Finally
+                    End Try
+                End If
+                j = j + 1
+            Loop Until j = MaxTries Or A <> "-1"
+
+            j = 0
+            Do
+                ' For example, a max depth of 30000 ft × 0.3048 = 9144 m, the same as the
+                ' metric default.
+                A = GetParameters("CV", 7)
+                If A <> "-1" Then
+                    If DepthUnits = "M" Then
+                        MaxDepthAlarm = Str(Math.Round(Val(A) * 0.3048)) 'in Mt (1 ft = .3048 mt)
+                        Command_Description = "Maximum Depth Alarm In Meters From Acquisition Board"
+                    Else
+                        MaxDepthAlarm = A 'in FT
+                        Command_Description = "Maximum Depth Alarm In Feet From Acquisition Board"
+                    End If
+                    MainMenu.MaxDepthAlarmLabel.Text = "Max Depth Alarm: " & MaxDepthAlarm
+                End If
+                Try
+                    PrintLine(FileHandle, TimeString & " " & MaxDepthAlarm & " " & Command_Description)
+                Catch
+                    MsgBox("Error Appending To Hoistman Log File")
+                Finally
+                End Try
+                j = j + 1
+            Loop Until j = MaxTries Or A <> "-1"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' This reads the tension and diff tension shutdowns, which the board keeps in pounds, in
+    ''' the display's tension units. GetParametersCaller and a tension unit change call it.
+    ''' </summary>
+    Public Sub GetTensionShutdowns()
+        Dim A As String = ""
+        Dim j As Integer = 0
+        Dim MaxTries As Integer = 10
+        If CommPortOpen Then
+            j = 0
+            Do
+                ' The board sends tension shutdown in pounds. For example, 2000 lb × 0.4535924
+                ' = 907.18, which rounds to 907 kg, the same as the metric default.
+                A = GetParameters("CP", 7)
+                If A <> "-1" Then
+                    If TensionUnits = "K" Then
+                        TensionSD = Str(Math.Round(Val(A) * 0.4535924)) 'in Kgs (1 lb = .4535924 kgs)
+                        Command_Description = "Tension Shutdown In Kilograms From Acquisition Board"
+                    Else
+                        TensionSD = A 'in Lbs
+                        Command_Description = "Tension Shutdown In Pounds From Acquisition Board"
+                    End If
+                    MainMenu.TensionSDLabel.Text = "Tension Shutdown Alarm: " & TensionSD
+                End If
+                ' When the read fails, this line logs TensionSD as it was before, that is, the
+                ' default value.
+                Try
+                    PrintLine(FileHandle, TimeString & " " & TensionSD & " " & Command_Description)
+                Catch
+                    MsgBox("Error Appending To Hoistman Log File")
+                Finally
+                End Try
+                j = j + 1
+            Loop Until j = MaxTries Or A <> "-1"
+
+            j = 0
+            Do
+                ' For example, a differential shutdown of 750 lb × 0.4535924 = 340.19 rounds
+                ' to 340 kg, the same as the metric default.
+                A = GetParameters("CT", 7)
+                If A <> "-1" Then
+                    If TensionUnits = "K" Then
+                        DeltaTensionSD = Str(Math.Round(Val(A) * 0.4535924)) 'in Kgs (1 lb = .4535924 kgs)
+                        Command_Description = "Diff Tension Shutdown In Kilograms From Acquisition Board"
+                    Else
+                        DeltaTensionSD = A 'in Lbs
+                        Command_Description = "Diff Tension Shutdown In Pounds From Acquisition Board"
+                    End If
+                    MainMenu.DiffTensionSDLabel.Text = "Diff Tension Shutdown Alarm: " & DeltaTensionSD
+                End If
+                Try
+                    PrintLine(FileHandle, TimeString & " " & DeltaTensionSD & " " & Command_Description)
+                Catch
+                    MsgBox("Error Appending To Hoistman Log File")
+                Finally
+                End Try
+                j = j + 1
+            Loop Until j = MaxTries Or A <> "-1"
         End If
     End Sub
 

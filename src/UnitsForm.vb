@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Depth units (Feet/Meters) and tension units (Pounds/Kilograms). A choice the operator clicks sets
 ''' the units and the main window's labels as GetParametersCaller does for the board's CN and CO
-''' replies, and tells the board: "U1" feet, "U0" meters, "O1" pounds, "O0" kilograms. MainModule and
+''' replies, and tells the board: "U1" feet, "U0" meters, "O1" pounds, "O0" kilograms. The alarms the
+''' board keeps in feet and pounds are then read again in the new units. MainModule and
 ''' Timer1_Tick check these buttons themselves; that is no click, so nothing is sent then.
 ''' </summary>
 Public Class UnitsForm
@@ -23,6 +24,7 @@ Public Class UnitsForm
                 Command_Description = "Set Depth Units To Meters Command By Hoist Panel Operator"
             End If
             Call SendUnits()
+            Call GetDepthAlarms()
         End If
     End Sub
 
@@ -40,6 +42,7 @@ Public Class UnitsForm
                 Command_Description = "Set Tension Units To Kilograms Command By Hoist Panel Operator"
             End If
             Call SendUnits()
+            Call GetTensionShutdowns()
         End If
     End Sub
 

@@ -170,6 +170,10 @@ Public Class SetupMenuTests
         Assert.True(Val(Ui(Function() DriveSpace.TotalSizeTextBox.Text)) > 0)
         Assert.True(Val(Ui(Function() DriveSpace.FreeSpaceTextBox.Text)) > 0)
         Leave(DriveSpace, DriveSpace.ExitButton)
+        Ui(Sub() HelpMenu.ManualButton.PerformClick())
+        Dim Started = Path.Combine(Program.Folder, "started-programs.txt")
+        WaitFor(Function() File.Exists(Started) AndAlso File.ReadAllText(Started).Contains("acrord32.exe"))
+        Assert.Contains("acrord32.exe c:\MANUAL.pdf" & vbLf, File.ReadAllText(Started))
         Leave(HelpMenu, HelpMenu.ExitButton)
         CloseSetupMenu()
     End Sub

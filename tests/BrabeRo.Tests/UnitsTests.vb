@@ -9,6 +9,12 @@ Public Class UnitsTests
         Me.Program = Program
     End Sub
 
+    ''' <summary>The four alarm values the main window shows: surface, max depth, tension S/D, diff tension S/D.</summary>
+    Private Shared Function AlarmLabels() As String
+        Return StartedProgram.Ui(Function() String.Join("/", {MainMenu.SurfaceAlarmLabel, MainMenu.MaxDepthAlarmLabel,
+            MainMenu.TensionSDLabel, MainMenu.DiffTensionSDLabel}.Select(Function(L) L.Text.Split(":"c)(1).Trim())))
+    End Function
+
     <Fact>
     Public Sub AUnitChangeReachesTheBoardAndTheLabels()
         StartedProgram.SetupMenuClick(SetupMenu.EngMetButton)
@@ -23,21 +29,28 @@ Public Class UnitsTests
             Assert.Equal("TENSION (Kgs)", StartedProgram.Ui(Function() MainMenu.TensionLabel.Text))
             Assert.Equal("0", StartedProgram.AskBoard("CN", 1))
             Assert.Equal("0", StartedProgram.AskBoard("CO", 1))
+            ' The alarms are read again from the board's feet and pounds, and alarm in the new units.
+            Assert.Equal("30/9144/907/340", AlarmLabels())
+            Program.TypeOnBoard("tension 2500")
+            StartedProgram.WaitFor(Function() StartedProgram.Ui(Function() MainMenu.TensionBox.ForeColor = Color.Red AndAlso MainMenu.TenAlarmTextBox.Visible))
             ' The next poll reports meters and kilograms, and the buttons stay as chosen.
             StartedProgram.WaitFor(Function() MUnits = "M")
             Assert.True(StartedProgram.Ui(Function() SetUnits.MetersButton.Checked AndAlso SetUnits.KGButton.Checked))
             Assert.Contains("Set Depth Units To Meters Command By Hoist Panel Operator", Program.RunLog())
         Finally
+            Program.TypeOnBoard("tension 0")
             StartedProgram.Ui(Sub() SetUnits.FeetButton.PerformClick())
             StartedProgram.WaitFor(Function() Program.BoardSaid("command U1"))
             StartedProgram.Ui(Sub() SetUnits.PoundsButton.PerformClick())
             StartedProgram.WaitFor(Function() Program.BoardSaid("command O1"))
+            StartedProgram.Answer(SetUnits, Sub()
+                                            End Sub, SetUnits.ExitButton)
+            StartedProgram.CloseSetupMenu()
         End Try
         Assert.Equal("1", StartedProgram.AskBoard("CN", 1))
+        Assert.Equal("100/30000/2000/750", AlarmLabels())
+        StartedProgram.WaitFor(Function() StartedProgram.Ui(Function() MainMenu.TensionBox.ForeColor = Color.Green AndAlso Not MainMenu.TenAlarmTextBox.Visible))
         Assert.Equal("SPEED (fpm)", StartedProgram.Ui(Function() MainMenu.LineSpeedLabel.Text))
-        StartedProgram.Answer(SetUnits, Sub()
-                                        End Sub, SetUnits.ExitButton)
-        StartedProgram.CloseSetupMenu()
         StartedProgram.WaitFor(Function() MUnits = "E")
     End Sub
 

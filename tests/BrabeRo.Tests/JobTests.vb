@@ -23,8 +23,7 @@ Public Class JobTests
         Dim FileName = Path.Combine(Program.Folder, PlotFile.Replace("\", "/"))
         ' The first row comes with the header; the main window adds one a second.
         StartedProgram.WaitFor(Function() StartedProgram.ReadOpenFile(FileName).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).Length >= 8, 20)
-        Dim Started = File.ReadAllText(Path.Combine(Program.Folder, "started-programs.txt"))
-        Assert.Contains("/Antares/LogPlot/Bin/LogPlot.exe /File:" & PlotFile & " /Template:C:\Antares\LogPlot\Templates\FP.PlotTemplate", Started)
+        Assert.Contains("/Antares/LogPlot/Bin/LogPlot.exe /File:" & PlotFile & " /Template:C:\Antares\LogPlot\Templates\FP.PlotTemplate", Program.StartedPrograms())
         Return StartedProgram.ReadOpenFile(FileName).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 

@@ -171,9 +171,8 @@ Public Class SetupMenuTests
         Assert.True(Val(Ui(Function() DriveSpace.FreeSpaceTextBox.Text)) > 0)
         Leave(DriveSpace, DriveSpace.ExitButton)
         Ui(Sub() HelpMenu.ManualButton.PerformClick())
-        Dim Started = Path.Combine(Program.Folder, "started-programs.txt")
-        WaitFor(Function() File.Exists(Started) AndAlso File.ReadAllText(Started).Contains("acrord32.exe"))
-        Assert.Contains("acrord32.exe c:\MANUAL.pdf" & vbLf, File.ReadAllText(Started))
+        WaitFor(Function() Program.StartedPrograms().Contains("acrord32.exe"))
+        Assert.Contains("acrord32.exe c:\MANUAL.pdf" & vbLf, Program.StartedPrograms())
         Leave(HelpMenu, HelpMenu.ExitButton)
         CloseSetupMenu()
     End Sub
@@ -301,7 +300,7 @@ Public Class SetupMenuTests
         Assert.Contains(" Zero Counts: 700 Pressure " & Channel & " Zeroed Command By Hoist Panel Operator", Log)
         Assert.Contains("Casing Pressure " & Channel & " Named By Hoist Panel Operator", Log)
         Assert.Contains("BAR Units For Pressure " & Channel & " Command By Hoist Panel Operator", Log)
-        Assert.Contains("osk.exe", File.ReadAllText(Path.Combine(Program.Folder, "started-programs.txt")))
+        Assert.Contains("osk.exe", Program.StartedPrograms())
     End Sub
 
     <Fact>

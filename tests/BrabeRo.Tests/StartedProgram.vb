@@ -201,6 +201,12 @@ Public Class StartedProgram
         Return ReadOpenFile(Directory.GetFiles(Path.Combine(Folder, "C:", "Run Logs"))(0))
     End Function
 
+    ''' <summary>What the host-program stand-in recorded: a line for each program started, with its arguments.</summary>
+    Public Function StartedPrograms() As String
+        Dim Record = Path.Combine(Folder, "started-programs.txt")
+        Return If(File.Exists(Record), File.ReadAllText(Record), "")
+    End Function
+
     ''' <summary>Opens the Setup Menu from the main window if it is not open, and clicks one of its buttons.</summary>
     Public Shared Sub SetupMenuClick(ByVal Target As Button)
         If Not Ui(Function() SetupMenu.Visible) Then

@@ -38,8 +38,7 @@ Public Class AlarmForm
 
         If UpdateData Then
 
-            ' Val reads only the leading number, so empty or non-numeric text counts as 0. That
-            ' lies inside this 0-based range.
+            ' The keypad dialog hands on only a number, so Val reads the whole entry.
             If Val(GetInput.NewValue.Text) >= 0 And Val(GetInput.NewValue.Text) <= imax Then
 
                 SurfaceAlarm = GetInput.NewValue.Text

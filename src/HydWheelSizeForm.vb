@@ -93,6 +93,7 @@ Public Class HydWheelSizeForm
                         oCP.WriteToPort(EncodedBytes)
                     Catch Excpt As Exception
                         MessageBox.Show("Unable To Send a To Comm Port!")
+                        Exit Sub
                     End Try
                     Try
                         ' Reads until Read returns -1, discarding any reply. An exception also

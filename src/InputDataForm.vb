@@ -41,9 +41,9 @@ Public Class InputDataForm
         '///<summary>
         '/// The button is used to enter the data in entry form.
         '///</summary>
-        If NewValue.Text <> "" Then '/// Only add new data if the form is NOT blank.
-            ' The check is on the displayed text, which the keys fill with the whole padded
-            ' buffer, not only the characters entered.
+        ' The keys fill the displayed text with the whole padded buffer, so a deleted entry reads
+        ' as spaces; that, and text typed into the box that is not a plain number, is no entry.
+        If Double.TryParse(NewValue.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then '/// Only add new data if the form holds a number.
             UpdateData = True
         Else
             UpdateData = False

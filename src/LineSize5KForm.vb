@@ -34,8 +34,7 @@ Public Class LineSize5KForm
             ' CheckedChanged also fires on the button being unchecked. This test keeps that event
             ' from sending its old command, so each choice sends exactly once.
             If SetLineSize5K.Line316Button.Checked = True Then
-                ' The buffers are cleared before the write and again after the log step. This
-                ' happens on every path, including a failed send.
+                ' The buffers are cleared before the write and again after the log step.
                 oCP.ClearBothBuffers()
                 ' Set WritePort  = to Line size command
                 WritePort = "k0"
@@ -45,12 +44,13 @@ Public Class LineSize5KForm
                 ' the three bytes 107, 48, 13.
                 tx = mystr.GetBytes(WritePort & Chr(13))
                 Try
-                    ' A failed write only shows a message. The log line below is still written, so
-                    ' the log can record a command the unit never received.
+                    ' A failed write shows a message and ends the handler, so the log records only
+                    ' a command that was sent.
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     ' The command text is repeated in this message. Change both together.
                     MessageBox.Show("Unable To Send k0 To Comm Port!")
+                    Exit Sub
                 End Try
                 ' Command_Description is left holding this text after the handler returns.
                 Command_Description = "Set 3/16 Line Size Command By Hoist Panel Operator"
@@ -63,7 +63,7 @@ Public Class LineSize5KForm
                 Finally
                     'Do this last
                 End Try
-                ' This also runs when the send or the log write failed.
+                ' This also runs when the log write failed.
                 oCP.ClearBothBuffers()
             End If
         End If
@@ -83,6 +83,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k1 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 7/32 Line Size Command By Hoist Panel Operator"
                 Try
@@ -111,6 +112,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k2 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 1/4 Line Size Command By Hoist Panel Operator"
                 Try
@@ -138,6 +140,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k3 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 9/32 Line Size Command By Hoist Panel Operator"
                 Try
@@ -167,6 +170,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k4 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 5/16 Line Size Command By Hoist Panel Operator"
                 Try
@@ -195,6 +199,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k5 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 3/8 Line Size Command By Hoist Panel Operator"
                 Try
@@ -224,6 +229,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k6 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 7/16 Line Size Command By Hoist Panel Operator"
                 Try
@@ -252,6 +258,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k7 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 15/32 Line Size Command By Hoist Panel Operator"
                 Try
@@ -281,6 +288,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k8 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set .472 Line Size Command By Hoist Panel Operator"
                 Try
@@ -310,6 +318,7 @@ Public Class LineSize5KForm
                     Call oCP.WriteToPort(tx)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send k9 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set .484 Line Size Command By Hoist Panel Operator"
                 Try
@@ -342,6 +351,7 @@ Public Class LineSize5KForm
                 Catch ex As Exception
                     ' This message repeats the command text and must change with it.
                     MessageBox.Show("Unable To Send k10 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set .492 Line Size Command By Hoist Panel Operator"
                 Try

@@ -42,12 +42,13 @@ Public Class LineSizeForm
                 ' becomes the bytes 78, 48, 13.
                 Dim WriteBytes() As Byte = encoding.GetBytes(WritePort + Chr(13))
 
-                ' A failed write only shows a message. The log entry below is still written, so it
-                ' records the operator's choice rather than confirmed delivery.
+                ' A failed write shows a message and ends the handler, so the log entry below
+                ' records only a size that was sent.
                 Try
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N0 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -84,6 +85,7 @@ Public Class LineSizeForm
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N1 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -117,6 +119,7 @@ Public Class LineSizeForm
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N2 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -151,6 +154,7 @@ Public Class LineSizeForm
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N8 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -184,6 +188,7 @@ Public Class LineSizeForm
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N9 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -219,6 +224,7 @@ Public Class LineSizeForm
                     oCP.WriteToPort(WriteBytes)
                 Catch ex As Exception
                     MessageBox.Show("Unable To Send N10 To Comm Port!")
+                    Exit Sub
                 End Try
 
 

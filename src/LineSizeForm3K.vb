@@ -34,9 +34,10 @@ Public Class LineSizeForm3K
                 Try
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
-                    ' A send failure is only shown. The log entry below is still written, so the
-                    ' log can record a size that never reached the port.
+                    ' A send failure is shown and ends the handler, so the log records only a size
+                    ' that reached the port.
                     MessageBox.Show("Unable To Send x0 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -76,6 +77,7 @@ Public Class LineSizeForm3K
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
                     MessageBox.Show("Unable To Send x1 To Comm Port!")
+                    Exit Sub
                 End Try
                 Command_Description = "Set 7/32 Line Size Command By Hoist Panel Operator"
                 Try
@@ -109,6 +111,7 @@ Public Class LineSizeForm3K
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
                     MessageBox.Show("Unable To Send x2 To Comm Port!")
+                    Exit Sub
                 End Try
 
                 Command_Description = "Set 1/4 Line Size Command By Hoist Panel Operator"
@@ -143,6 +146,7 @@ Public Class LineSizeForm3K
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
                     MessageBox.Show("Unable To Send x3 To Comm Port!")
+                    Exit Sub
                 End Try
 
 
@@ -179,6 +183,7 @@ Public Class LineSizeForm3K
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
                     MessageBox.Show("Unable To Send x4 To Comm Port!")
+                    Exit Sub
                 End Try
 
                 Command_Description = "Set 5/16 Line Size Command By Hoist Panel Operator"
@@ -214,6 +219,7 @@ Public Class LineSizeForm3K
                     oCP.WriteToPort(bytes)
                 Catch ex As System.Exception
                     MessageBox.Show("Unable To Send x5 To Comm Port!")
+                    Exit Sub
                 End Try
 
                 Command_Description = "Set 3/8 Line Size Command By Hoist Panel Operator"

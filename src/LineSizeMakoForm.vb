@@ -32,12 +32,13 @@ Public Class LineSizeMakoForm
         ' The frame is the ASCII code followed by a carriage return, so "o0" goes out as three
         ' bytes: 111, 48, 13.
         sendBuffer = encoder.GetBytes(WritePort & vbCr)
-        ' A failed write only shows a message. The log entry below is still written, so the log
-        ' can record a size the controller never received.
+        ' A failed write shows a message and ends the handler, so the log records only a size
+        ' that was sent.
         Try
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o0 To Comm Port!")
+            Exit Sub
         End Try
         ' Command_Description is not local, so it keeps this text after the handler returns.
         Command_Description = "Set .092 Line Size Command By Hoist Panel Operator"
@@ -68,6 +69,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o1 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .108 Line Size Command By Hoist Panel Operator"
         Try
@@ -94,6 +96,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o2 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .125 Line Size Command By Hoist Panel Operator"
         Try
@@ -120,6 +123,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o3 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .137 Line Size Command By Hoist Panel Operator"
         Try
@@ -146,6 +150,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o4 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .140 Line Size Command By Hoist Panel Operator"
         Try
@@ -172,6 +177,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o5 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .150 Line Size Command By Hoist Panel Operator"
         Try
@@ -198,6 +204,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o6 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .153 Line Size Command By Hoist Panel Operator"
         Try
@@ -224,6 +231,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o7 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set .160 Line Size Command By Hoist Panel Operator"
         Try
@@ -250,6 +258,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o8 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set 3/16 Line Size Command By Hoist Panel Operator"
         Try
@@ -276,6 +285,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o9 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set 7/32 Line Size Command By Hoist Panel Operator"
         Try
@@ -304,6 +314,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o10 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set 1/4 Line Size Command By Hoist Panel Operator"
         Try
@@ -330,6 +341,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o11 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set 9/32 Line Size Command By Hoist Panel Operator"
         Try
@@ -357,6 +369,7 @@ Public Class LineSizeMakoForm
             oCP.WriteToPort(sendBuffer)
         Catch exp As Exception
             MessageBox.Show("Unable To Send o12 To Comm Port!")
+            Exit Sub
         End Try
         Command_Description = "Set 5/16 Line Size Command By Hoist Panel Operator"
         Try

@@ -795,13 +795,13 @@ DontConvert2:
                 j = j + 1
             Loop Until j = MaxTries Or A <> "-1"
 
-            ' Line size replies are two characters with a leading space, such as " 3", and
-            ' their meaning depends on HeadType. A reply that matches none of the cases
-            ' selects the last button of that head's list, except for 3K, where no button
-            ' changes.
+            ' Line size replies are the code with a leading space, such as " 3" or " 10", so up
+            ' to three characters are read. Their meaning depends on HeadType. A reply that
+            ' matches none of the cases selects the last button of that head's list, except for
+            ' 3K, where no button changes.
             j = 0
             Do
-                A = GetParameters("CH", 2)
+                A = GetParameters("CH", 3)
                 If HeadType = "5K" Then
                     If A = " 0" Then
                         SetLineSize5K.Line316Button.Checked = True

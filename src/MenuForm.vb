@@ -512,8 +512,9 @@ Public Class MenuForm
             End If
         End If
         ' The sign is applied only after the files are written, so the depth, time and LAS lines
-        ' carry the unsigned depth field.
-        If Sign = "-" Then
+        ' carry the unsigned depth field. It goes only on the depth this tick read, which a short
+        ' reply leaves already signed.
+        If Sign = "-" And BytesRead = 42 Then
             DEPTH = Str(Val(DEPTH) * -1)
         End If
         MainMenu.DepthBox.Text = DEPTH
@@ -980,8 +981,6 @@ Public Class MenuForm
 
         End Try
 
-        ' This path writes only the first eleven fields of the data file and never closes the
-        ' depth-driven log.
         Try
             DATFileHandle = FreeFile()
             FileOpen(DATFileHandle, DATFileName, OpenMode.Output)
@@ -1014,6 +1013,30 @@ Public Class MenuForm
             Write(DATFileHandle, FullScalePressure2)
             Write(DATFileHandle, Pressure1ZeroCounts)
             Write(DATFileHandle, Pressure2ZeroCounts)
+            If Pressure1Enabled = True Then
+                Write(DATFileHandle, "Pressure1Enabled")
+            Else
+                Write(DATFileHandle, "Pressure1Disabled")
+            End If
+            If Pressure2Enabled = True Then
+                Write(DATFileHandle, "Pressure2Enabled")
+            Else
+                Write(DATFileHandle, "Pressure2Disabled")
+            End If
+            If P1Units = "P" Then
+                Write(DATFileHandle, "P")
+            ElseIf P1Units = "K" Then
+                Write(DATFileHandle, "K")
+            Else
+                Write(DATFileHandle, "B")
+            End If
+            If P2Units = "P" Then
+                Write(DATFileHandle, "P")
+            ElseIf P2Units = "K" Then
+                Write(DATFileHandle, "K")
+            Else
+                Write(DATFileHandle, "B")
+            End If
         Catch
             MsgBox("Error Creating HOISTMAN Data File")
         Finally
@@ -1026,6 +1049,13 @@ Public Class MenuForm
 
                 MsgBox("Error Closing LAS File")
 
+            End Try
+        End If
+        If DepthFileOpen Then
+            Try
+                FileClose(DepthFileHandle)
+            Catch
+                MsgBox("Error Closing Depth-driven Log File")
             End Try
         End If
 

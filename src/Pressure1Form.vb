@@ -50,9 +50,9 @@ Public Class Pressure1Form
         ' anything else is refused and the stored zero is left unchanged.
         If Pressure1Counts > 644 And Pressure1Counts < 844 Then
             Pressure1ZeroCounts = Pressure1Counts
-            ' PSIFactor1 is only recomputed when fullscale is set, so after zeroing, the new span
-            ' takes effect only once fullscale is entered again.
+            ' The new span takes effect at once, with the fullscale already set.
             Span16maCounts1 = FullScaleCounts - Pressure1ZeroCounts
+            PSIFactor1 = Val(FullScalePressure1) / Span16maCounts1
             Command_Description = "Pressure 1 Zeroed Command By Hoist Panel Operator"
             Try
                 PrintLine(FileHandle, TimeString & " Zero Counts: " & Pressure1ZeroCounts & " " & Command_Description)
@@ -99,13 +99,16 @@ Public Class Pressure1Form
                 MainMenu.Pressure1NameLabel.Visible = True
             End If
         End If
+        ' Only a yes is logged; a no changed nothing.
+        If Response = True Then
+            Try
+                PrintLine(FileHandle, TimeString & " " & Command_Description)
+            Catch
+                MsgBox("Error Appending To Hoistman Log File")
+            End Try
+        End If
         ' Cleared so the next Respond dialog does not start with a leftover yes.
         Response = False
-        Try
-            PrintLine(FileHandle, TimeString & " " & Command_Description)
-        Catch
-            MsgBox("Error Appending To Hoistman Log File")
-        End Try
 
 
     End Sub

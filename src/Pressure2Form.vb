@@ -29,9 +29,9 @@ Public Class Pressure2Form
         ' themselves are rejected.
         If Pressure2Counts > 644 And Pressure2Counts < 844 Then
             Pressure2ZeroCounts = Pressure2Counts
-            ' The span is rebuilt from the new zero, but PSIFactor2 is only recomputed when
-            ' fullscale is set, so it keeps the old span until then.
+            ' The span and PSIFactor2 are rebuilt from the new zero, with the fullscale already set.
             Span16maCounts2 = FullScaleCounts - Pressure2ZeroCounts
+            PSIFactor2 = Val(FullScalePressure2) / Span16maCounts2
             Command_Description = "Pressure 2 Zeroed Command By Hoist Panel Operator"
             ' Each log line has its own Try, so a failed first write still lets the second one
             ' run. The zero is already stored either way.
@@ -104,14 +104,17 @@ Public Class Pressure2Form
                 MainMenu.Pressure2NameLabel.Visible = True
             End If
         End If
+        ' Only a yes is logged; a no changed nothing.
+        If Response = True Then
+            Try
+                PrintLine(FileHandle, TimeString & " " & Command_Description) 'Log this event
+            Catch
+                MsgBox("Error Appending To Hoistman Log File")
+            End Try
+        End If
         ' Response is cleared so the next Respond prompt does not start with a yes left over from
         ' this one.
         Response = False
-        Try
-            PrintLine(FileHandle, TimeString & " " & Command_Description) 'Log this event
-        Catch
-            MsgBox("Error Appending To Hoistman Log File")
-        End Try
     End Sub
 
     ''' <summary>

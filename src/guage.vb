@@ -212,6 +212,11 @@ Public Property Current() As Double
         g.DrawArc(mypen, myRectF, 90, mytenstion)
 
 
+        mypen.Dispose()
+        mysolidbrush.Dispose()
+        myfont.Dispose()
+        ' Raises the Paint event for the host form's handlers.
+        MyBase.OnPaint(e)
     End Sub
 
     Private Sub Guage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -220,6 +220,11 @@ Public Property Current() As Double
         mytenstion = Convert.ToInt32(sweepangleE1)
         g.DrawArc(mypen, myRectF, 270, mytenstion)
 
+        mypen.Dispose()
+        mysolidbrush.Dispose()
+        myfont.Dispose()
+        ' Raises the Paint event for the host form's handlers.
+        MyBase.OnPaint(e)
     End Sub
 
     Private Sub Guage2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -116,7 +116,7 @@ Module Program
                 If Settings.ContainsKey(Command) Then
                     Dim Width As Integer = If(Command = "CE" OrElse Command = "Ca" OrElse Command = "CN" OrElse Command = "Cf" OrElse
                         Command = "CM" OrElse Command = "CO" OrElse Command = "CU" OrElse Command = "Cc", 1, 7)
-                    If Command = "CH" Then Return (" " & Settings("CH")).PadRight(2).Substring(0, 2)
+                    If Command = "CH" Then Return " " & Settings("CH")
                     Return Settings(Command).PadRight(Width).Substring(0, Width)
                 End If
             Case "Z" : Move() : DepthFeet = Num(Value)

@@ -78,6 +78,30 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ANegativeDepthStaysNegativeWhileTheBoardIsSilent()
+        Program.TypeOnBoard("speed -600")
+        Try
+            WaitFor(Function() Val(Ui(Function() MainMenu.DepthBox.Text)) < -5)
+            Program.TypeOnBoard("speed 0")
+            Program.PauseBoard(True)
+            Try
+                For Tick = 1 To 40
+                    Assert.True(Val(Ui(Function() MainMenu.DepthBox.Text)) < 0)
+                    Threading.Thread.Sleep(50)
+                Next
+            Finally
+                Program.PauseBoard(False)
+            End Try
+        Finally
+            Program.TypeOnBoard("speed 0")
+            SetupMenuClick(SetupMenu.btnZeroDepth)
+            Confirm(True)
+            CloseSetupMenu()
+        End Try
+        WaitFor(Function() Val(Ui(Function() MainMenu.DepthBox.Text)) = 0)
+    End Sub
+
+    <Fact>
     Public Sub PastTheMaxDepthTheShutdownCanBeDisabledFromTheMainWindow()
         SetupMenuClick(SetupMenu.AlarmsButton)
         Click(AlarmMenu.MaxDepthShutdownButton)

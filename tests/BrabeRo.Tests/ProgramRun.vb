@@ -61,6 +61,31 @@ Public Class ProgramRun
         Loop
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal Name As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11.so.6" (ByVal Display As IntPtr, ByVal Name As String, ByVal OnlyIfExists As Boolean) As IntPtr
+    Private Declare Function XSendEvent Lib "libX11.so.6" (ByVal Display As IntPtr, ByVal Window As IntPtr, ByVal Propagate As Boolean, ByVal Mask As IntPtr, ByVal XEvent() As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal Display As IntPtr) As Integer
+
+    ''' <summary>
+    ''' Closes the window with this title at the screen's corner (not the board-link tests' one, moved
+    ''' off the screen) as its close box does: the window gets WM_DELETE_WINDOW.
+    ''' </summary>
+    Public Shared Sub CloseWindow(ByVal Title As String)
+        Dim Display = XOpenDisplay(IntPtr.Zero)
+        ' An XClientMessageEvent in its 24 slots: type, window, message type, format, data.
+        Dim XEvent(23) As IntPtr
+        XEvent(0) = New IntPtr(33)
+        Using p = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^" & Title & "$"" getwindowgeometry --shell %@") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim Geometry = p.StandardOutput.ReadToEnd()
+            XEvent(4) = New IntPtr(Long.Parse(Text.RegularExpressions.Regex.Match(Geometry, "WINDOW=(\d+)\nX=0\n").Groups(1).Value))
+        End Using
+        XEvent(5) = XInternAtom(Display, "WM_PROTOCOLS", False)
+        XEvent(6) = New IntPtr(32)
+        XEvent(7) = XInternAtom(Display, "WM_DELETE_WINDOW", False)
+        XSendEvent(Display, XEvent(4), False, IntPtr.Zero, XEvent)
+        XCloseDisplay(Display)
+    End Sub
+
     Public ReadOnly Property Ended As Boolean
         Get
             Return Proc.WaitForExit(0)

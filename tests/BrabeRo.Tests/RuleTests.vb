@@ -46,6 +46,29 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub AnEntryThatIsNoNumberIsNotTaken()
+        Dim Mark = Program.Commands().Length
+        ' Letters typed into the entry box after a number.
+        SetupMenuClick(SetupMenu.HydHeadParametersButton)
+        Shown(HydWheelSizeMenu)
+        Click(HydWheelSizeMenu.LbsPerPSIButton)
+        Answer(GetInput, Sub() GetInput.NewValue.Text = "250abc", GetInput.OKButton)
+        Leave(HydWheelSizeMenu, HydWheelSizeMenu.ExitButton)
+        ' A digit pressed and deleted again.
+        SetupMenuClick(SetupMenu.AlarmsButton)
+        Click(AlarmMenu.SurfAlarm)
+        Answer(GetInput, Sub()
+                             GetInput.Controls.OfType(Of Button)().First(Function(Key) Key.Text = "5").PerformClick()
+                             GetInput.DelButton.PerformClick()
+                         End Sub, GetInput.OKButton)
+        Leave(AlarmMenu, AlarmMenu.ExitButton)
+        CloseSetupMenu()
+        Threading.Thread.Sleep(300)
+        Assert.Empty(Program.Commands().Skip(Mark))
+        Assert.Equal("Surface Alarm: 100", Ui(Function() MainMenu.SurfaceAlarmLabel.Text).TrimEnd())
+    End Sub
+
+    <Fact>
     Public Sub TensionCalOpensOnlyAtZeroDepthAndUnder200()
         Program.TypeOnBoard("tension 500")
         Try

@@ -66,6 +66,31 @@ Public Class SetupMenuTests
     End Sub
 
     <Fact>
+    Public Sub AMakoLineSizeOfTwoDigitsIsReadBackAsSet()
+        ChooseHead(SetHeadType.HeadMakoRadioButton, "m")
+        Try
+            Dim Mark = Program.Commands().Length
+            SetupMenuClick(SetupMenu.LineSizeButton)
+            Shown(SetLineSizeMako)
+            Ui(Sub() SetLineSizeMako.Line14Button.PerformClick())
+            Program.WaitForCommand(Mark, "o10")
+            Leave(SetLineSizeMako, SetLineSizeMako.ExitButton)
+            CloseSetupMenu()
+            ' The board's settings read again, as at the start.
+            Ui(Sub()
+                   ProgramStart = True
+                   GetParametersCaller()
+                   ProgramStart = False
+               End Sub)
+            Assert.True(Ui(Function() SetLineSizeMako.Line14Button.Checked))
+            Assert.Contains(" 10 Line Size Is 1/4 From Acquisition Board", Program.RunLog())
+        Finally
+            ChooseHead(SetHeadType.HeadSharkRadioButton, "g")
+            CloseSetupMenu()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub HeadOtherParametersSendWheelStretchAndWeight()
         ChooseHead(SetHeadType.HeadOtherRadioButton, "h")
         Dim Mark = Program.Commands().Length
@@ -271,6 +296,10 @@ Public Class SetupMenuTests
         Click(Part(Menu, "PressureEnableButton"))
         Confirm(True)
         Assert.True(Ui(Function() Box.Visible))
+        ' A no to disabling leaves it enabled, with no log line.
+        Click(Part(Menu, "PressureEnableButton"))
+        Confirm(False)
+        Assert.True(Ui(Function() Box.Visible))
         Try
             Program.TypeOnBoard("pressure" & Channel & " 700")
             WaitFor(Function() Counts() = 700)
@@ -298,6 +327,7 @@ Public Class SetupMenuTests
         Assert.False(Ui(Function() Box.Visible))
         Dim Log = Program.RunLog()
         Assert.Contains(" Zero Counts: 700 Pressure " & Channel & " Zeroed Command By Hoist Panel Operator", Log)
+        Assert.Single(Text.RegularExpressions.Regex.Matches(Log, "Pressure " & Channel & " Enabled Command By Hoist Panel Operator"))
         Assert.Contains("Casing Pressure " & Channel & " Named By Hoist Panel Operator", Log)
         Assert.Contains("BAR Units For Pressure " & Channel & " Command By Hoist Panel Operator", Log)
         Assert.Contains("osk.exe", Program.StartedPrograms())

@@ -176,6 +176,11 @@ Public Class StartedProgram
         WaitFor(Function() Commands().Skip(Mark).Contains(Expected))
     End Sub
 
+    ''' <summary>Stops or resumes the board stand-in, as a board that goes silent on the link.</summary>
+    Public Sub PauseBoard(ByVal Paused As Boolean)
+        Process.Start("kill", If(Paused, "-STOP ", "-CONT ") & BoardProcess.Id).WaitForExit()
+    End Sub
+
     Public Function BoardSaid(ByVal Text As String) As Boolean
         SyncLock BoardOutput
             Return BoardOutput.ToString().Contains(Text)

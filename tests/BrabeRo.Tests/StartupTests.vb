@@ -55,4 +55,17 @@ Public Class StartupTests
             Assert.Contains("Hoistman Log Ends On: ", Run.RunLog())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheCloseBoxSavesEverySetting()
+        Using Run As New ProgramRun()
+            Run.Start()
+            Run.WaitForLog("Time    Unit Dir Depth Speed Tension Pressure1 Pressure2")
+            ProgramRun.WaitForWindow("Contoso Hoist Systems")
+            ProgramRun.CloseWindow("Contoso Hoist Systems")
+            StartedProgram.WaitFor(Function() Run.Ended, 20)
+            Assert.Matches("""Pressure1(En|Dis)abled"",""Pressure2(En|Dis)abled"",""[PKB]"",""[PKB]"",\s*$", File.ReadAllText(Run.CPath("HOISTMAN.DAT")))
+            Assert.Contains("Hoistman Log Ends On: ", Run.RunLog())
+        End Using
+    End Sub
 End Class

@@ -82,7 +82,6 @@ Public Class MainWindowTests
         Program.TypeOnBoard("speed -600")
         Try
             WaitFor(Function() Val(Ui(Function() MainMenu.DepthBox.Text)) < -5)
-            Program.TypeOnBoard("speed 0")
             Program.PauseBoard(True)
             Try
                 For Tick = 1 To 40

@@ -23,8 +23,6 @@ Public Class HydWheelSizeForm
                 ' CheckedChanged fires for the button being cleared as well as the one being
                 ' checked, so only the checked one sends.
                 If Wheel4FtButton.Checked Then
-                    WheelSize = "4 Ft."
-                    WheelSizeNum = "4.0000"
                     oCP.ClearBothBuffers()
                     WritePort = "c"
                     Dim EncodedBytes As Byte()    'Converts Serial Port Data To ASCII Data
@@ -33,9 +31,11 @@ Public Class HydWheelSizeForm
                     EncodedBytes = ASCIIE.GetBytes(WritePort & Chr(13))
                     Try
                         oCP.WriteToPort(EncodedBytes)
+                        WheelSize = "4 Ft."
+                        WheelSizeNum = "4.0000"
                     Catch Excpt As Exception
                         ' A failed write only shows a message, and WheelSize and WheelSizeNum keep
-                        ' the new values.
+                        ' the old values.
                         MessageBox.Show("Unable To Send c To Comm Port!")
                     End Try
                 End If
@@ -47,8 +47,6 @@ Public Class HydWheelSizeForm
         If Not ProgramStart Then
             If CommPortOpen Then
                 If Wheel125MtButton.Checked Then
-                    WheelSize = "1.25 Mt."
-                    WheelSizeNum = "4.1010"
                     oCP.ClearBothBuffers()
                     WritePort = "d"
                     Dim EncodedBytes As Byte()   'Converts Serial Port Data To ASCII Data
@@ -56,6 +54,8 @@ Public Class HydWheelSizeForm
                     EncodedBytes = ASCIIE.GetBytes(WritePort & Chr(13))
                     Try
                         oCP.WriteToPort(EncodedBytes)
+                        WheelSize = "1.25 Mt."
+                        WheelSizeNum = "4.1010"
                     Catch Excpt As Exception
                         MessageBox.Show("Unable To Send d To Comm Port!")
                     End Try

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Each radio button records a wheel name and calibration value, then sends W0 to W5 with a
-''' carriage return.
+''' Each radio button sends W0 to W5 with a carriage return, then records a wheel name and
+''' calibration value.
 ''' </summary>
 Public Class WheelSizeForm
     Inherits System.Windows.Forms.Form
@@ -24,13 +24,11 @@ Public Class WheelSizeForm
         ' While ProgramStart is True no handler records or sends anything.
         If ProgramStart = False Then
             ' With the port closed, WheelSize and WheelSizeNum are left unchanged too, so the
-            ' recorded size changes only when a send is tried.
+            ' recorded size changes only when the send goes out.
             If CommPortOpen = True Then
                 ' CheckedChanged fires for the button losing its check as well as the one gaining
                 ' it; only the newly checked button acts.
                 If Wheel2FtButton.Checked = True Then
-                    WheelSize = "2 Ft."
-                    WheelSizeNum = "2.0000"
                     oCP.ClearBothBuffers()
                     WritePort = "W0"
 
@@ -42,9 +40,10 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = "2 Ft."
+                        WheelSizeNum = "2.0000"
                     Catch exc As Exception
-                        ' A failed write still leaves WheelSize and WheelSizeNum set to the new
-                        ' wheel.
+                        ' A failed write leaves WheelSize and WheelSizeNum as they were.
                         MessageBox.Show("Unable To Send W0 To Comm Port!")
                     End Try
 
@@ -57,8 +56,6 @@ Public Class WheelSizeForm
         If ProgramStart = False Then
             If CommPortOpen = True Then
                 If Wheel3FtButton.Checked = True Then
-                    WheelSize = "3 Ft."
-                    WheelSizeNum = "3.0000"
                     oCP.ClearBothBuffers()
                     WritePort = "W1"
 
@@ -69,6 +66,8 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = "3 Ft."
+                        WheelSizeNum = "3.0000"
                     Catch exc As Exception
                         MessageBox.Show("Unable To Send W1 To Comm Port!")
                     End Try
@@ -82,8 +81,6 @@ Public Class WheelSizeForm
         If ProgramStart = False Then
             If CommPortOpen = True Then
                 If Wheel4FtButton.Checked = True Then
-                    WheelSize = "4 Ft."
-                    WheelSizeNum = "4.0000"
                     oCP.ClearBothBuffers()
                     WritePort = "W2"
 
@@ -94,6 +91,8 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = "4 Ft."
+                        WheelSizeNum = "4.0000"
                     Catch exc As Exception
                         MessageBox.Show("Unable To Send W2 To Comm Port!")
                     End Try
@@ -107,10 +106,6 @@ Public Class WheelSizeForm
         If ProgramStart = False Then
             If CommPortOpen = True Then
                 If Wheel625MtButton.Checked = True Then
-                    WheelSize = ".625 Mt."
-                    ' Metric wheels carry a calibration value that differs from their printed
-                    ' size; keep each value paired with its button and command code.
-                    WheelSizeNum = "2.0505"
                     oCP.ClearBothBuffers()
                     WritePort = "W3"
 
@@ -121,6 +116,10 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = ".625 Mt."
+                        ' Metric wheels carry a calibration value that differs from their printed
+                        ' size; keep each value paired with its button and command code.
+                        WheelSizeNum = "2.0505"
                     Catch exc As Exception
                         MessageBox.Show("Unable To Send W3 To Comm Port!")
                     End Try
@@ -134,8 +133,6 @@ Public Class WheelSizeForm
         If ProgramStart = False Then
             If CommPortOpen = True Then
                 If Wheel125MtButton.Checked = True Then
-                    WheelSize = "1.25 Mt."
-                    WheelSizeNum = "4.1010"
                     oCP.ClearBothBuffers()
                     WritePort = "W4"
 
@@ -146,6 +143,8 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = "1.25 Mt."
+                        WheelSizeNum = "4.1010"
                     Catch exc As Exception
                         MessageBox.Show("Unable To Send W4 To Comm Port!")
                     End Try
@@ -163,8 +162,6 @@ Public Class WheelSizeForm
         If ProgramStart = False Then
             If CommPortOpen = True Then
                 If WheelUniversalButton.Checked = True Then
-                    WheelSize = "Universal"
-                    WheelSizeNum = "3.9670"
                     oCP.ClearBothBuffers()
                     WritePort = "W5"
 
@@ -175,6 +172,8 @@ Public Class WheelSizeForm
 
                     Try
                         oCP.WriteToPort(byteOutString)
+                        WheelSize = "Universal"
+                        WheelSizeNum = "3.9670"
                     Catch exc As Exception
                         MessageBox.Show("Unable To Send W5 To Comm Port!")
                     End Try

@@ -39,7 +39,7 @@ Module MainModule
     ''' All size outputs are 32-bit Integers passed by reference. The ANSI entry point takes the
     ''' root path as a string such as "C:\".
     ''' </summary>
-    Private Declare Function GetDiskFreeSpace Lib "kernel32" Alias "GetDiskFreeSpaceA" (ByVal lpRootPathName As String, ByRef lpSectorsPerCluster As Integer, ByRef lpBytesPerSector As Integer, ByRef lpNumberOfFreeClusters As Integer, ByRef lpTtoalNumberOfClusters As Integer) As Integer
+    Private Declare Function GetDiskFreeSpace Lib "kernel32" Alias "GetDiskFreeSpaceA" (ByVal lpRootPathName As String, ByRef lpSectorsPerCluster As Integer, ByRef lpBytesPerSector As Integer, ByRef lpNumberOfFreeClusters As Integer, ByRef lpTotalNumberOfClusters As Integer) As Integer
     Public CommPortOpen As Boolean = False
     Public Com2PortOpen As Boolean = False
     ''' <summary>

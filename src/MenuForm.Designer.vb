@@ -48,7 +48,7 @@ Partial Class MenuForm
     Friend WithEvents MaxSDEnabledLabel As System.Windows.Forms.Label
     Friend WithEvents DisMaxDepthSDButton As System.Windows.Forms.Button
     Friend WithEvents StopWatchButton As System.Windows.Forms.Button
-    Friend WithEvents StopWatchLabe1 As System.Windows.Forms.Label
+    Friend WithEvents StopWatchLabel As System.Windows.Forms.Label
     Friend WithEvents StopWatchGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents btnZeroTension As System.Windows.Forms.Button
@@ -70,7 +70,7 @@ Partial Class MenuForm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MenuForm))
         Me.StopWatchGroupBox = New System.Windows.Forms.GroupBox
         Me.StopWatchButton = New System.Windows.Forms.Button
-        Me.StopWatchLabe1 = New System.Windows.Forms.Label
+        Me.StopWatchLabel = New System.Windows.Forms.Label
         Me.MaxSDEnabledLabel = New System.Windows.Forms.Label
         Me.MaxDepthAlarmLabel = New System.Windows.Forms.Label
         Me.SurfaceAlarmLabel = New System.Windows.Forms.Label
@@ -131,7 +131,7 @@ Partial Class MenuForm
         'StopWatchGroupBox
         Me.StopWatchGroupBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.StopWatchGroupBox.Controls.Add(Me.StopWatchButton)
-        Me.StopWatchGroupBox.Controls.Add(Me.StopWatchLabe1)
+        Me.StopWatchGroupBox.Controls.Add(Me.StopWatchLabel)
         Me.StopWatchGroupBox.Location = New System.Drawing.Point(543, 189)
         Me.StopWatchGroupBox.Name = "StopWatchGroupBox"
         Me.StopWatchGroupBox.Size = New System.Drawing.Size(89, 73)
@@ -146,15 +146,15 @@ Partial Class MenuForm
         Me.StopWatchButton.TabIndex = 65
         Me.StopWatchButton.Text = "Start Timer"
         Me.StopWatchButton.UseVisualStyleBackColor = False
-        'StopWatchLabe1
-        Me.StopWatchLabe1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.StopWatchLabe1.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StopWatchLabe1.Location = New System.Drawing.Point(15, 46)
-        Me.StopWatchLabe1.Name = "StopWatchLabe1"
-        Me.StopWatchLabe1.Size = New System.Drawing.Size(62, 24)
-        Me.StopWatchLabe1.TabIndex = 66
-        Me.StopWatchLabe1.Text = "00:00:00"
-        Me.StopWatchLabe1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        'StopWatchLabel
+        Me.StopWatchLabel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.StopWatchLabel.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StopWatchLabel.Location = New System.Drawing.Point(15, 46)
+        Me.StopWatchLabel.Name = "StopWatchLabel"
+        Me.StopWatchLabel.Size = New System.Drawing.Size(62, 24)
+        Me.StopWatchLabel.TabIndex = 66
+        Me.StopWatchLabel.Text = "00:00:00"
+        Me.StopWatchLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'MaxSDEnabledLabel
         Me.MaxSDEnabledLabel.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MaxSDEnabledLabel.ForeColor = System.Drawing.Color.Red

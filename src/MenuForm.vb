@@ -213,7 +213,7 @@ Public Class MenuForm
             Try
                 Do
                 Loop Until oCP.Read(1) = -1
-            Catch fred As Exception
+            Catch ex As Exception
             End Try
             oCP.ClearBothBuffers()
 
@@ -464,7 +464,7 @@ Public Class MenuForm
                         Else
                             StopWatchSec = "0" & Str(StopWatchSecCalc).Trim
                         End If
-                        MainMenu.StopWatchLabe1.Text = StopWatchHour & ":" & StopWatchMin & ":" & StopWatchSec
+                        MainMenu.StopWatchLabel.Text = StopWatchHour & ":" & StopWatchMin & ":" & StopWatchSec
                     End If
                 End If
             End If

@@ -127,12 +127,12 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TheStopwatchCountsSecondsUntilStopped()
         Ui(Sub() MainMenu.StopWatchButton.PerformClick())
-        WaitFor(Function() Ui(Function() MainMenu.StopWatchLabe1.Text) = "0:00:02")
+        WaitFor(Function() Ui(Function() MainMenu.StopWatchLabel.Text) = "0:00:02")
         Ui(Sub() MainMenu.StopWatchButton.PerformClick())
         Assert.Equal("Start Timer", Ui(Function() MainMenu.StopWatchButton.Text))
-        Dim Stopped = Ui(Function() MainMenu.StopWatchLabe1.Text)
+        Dim Stopped = Ui(Function() MainMenu.StopWatchLabel.Text)
         Threading.Thread.Sleep(1500)
-        Assert.Equal(Stopped, Ui(Function() MainMenu.StopWatchLabe1.Text))
+        Assert.Equal(Stopped, Ui(Function() MainMenu.StopWatchLabel.Text))
     End Sub
 
     <Fact>

@@ -145,7 +145,7 @@ Public Property Current() As Double
         Dim mysolidbrush As New System.Drawing.SolidBrush(System.Drawing.Color.Green)
         Dim myRectF As System.Drawing.Rectangle
         Dim myfont As System.Drawing.Font
-        Dim mytenstion As Integer
+        Dim mysweepangle As Integer
         Dim tension2 As Double
         Dim currents As Double
 
@@ -186,8 +186,8 @@ Public Property Current() As Double
         Else
             sweepangleE1 = tension2 / (8000 / 360)
         End If
-        mytenstion = Convert.ToInt32(sweepangleE1)
-        g.DrawArc(mypen, myRectF, 90, mytenstion)
+        mysweepangle = Convert.ToInt32(sweepangleE1)
+        g.DrawArc(mypen, myRectF, 90, mysweepangle)
 
         Dim J As Integer
         Dim X As Double
@@ -208,8 +208,8 @@ Public Property Current() As Double
         Else
             tension2 = currents / (8000 / 360)
         End If
-        mytenstion = Convert.ToInt32(tension2)
-        g.DrawArc(mypen, myRectF, 90, mytenstion)
+        mysweepangle = Convert.ToInt32(tension2)
+        g.DrawArc(mypen, myRectF, 90, mysweepangle)
 
 
         mypen.Dispose()

@@ -145,7 +145,7 @@ Public Property Current() As Double
         Dim mysolidbrush As New System.Drawing.SolidBrush(System.Drawing.Color.Green)
         Dim myRectF As System.Drawing.Rectangle
         Dim myfont As System.Drawing.Font
-        Dim mytenstion As Integer
+        Dim mysweepangle As Integer
         Dim currents As Double
 
         Dim LeftE1, TopE1, mysizeE1 As Single
@@ -217,8 +217,8 @@ Public Property Current() As Double
             currents = (currents - 800)
             sweepangleE1 = currents / (4800 / 100)
         End If
-        mytenstion = Convert.ToInt32(sweepangleE1)
-        g.DrawArc(mypen, myRectF, 270, mytenstion)
+        mysweepangle = Convert.ToInt32(sweepangleE1)
+        g.DrawArc(mypen, myRectF, 270, mysweepangle)
 
         mypen.Dispose()
         mysolidbrush.Dispose()

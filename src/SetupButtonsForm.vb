@@ -244,7 +244,7 @@ Public Class SetupButtonsForm
 
     Private Sub SummaryButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SummaryButton.Click
 
-        Dim BarrieOnOffString As String
+        Dim BarrierOnOffString As String
         Dim EncoderDirString As String
         Dim DepthUnitsString As String
         Dim TensionUnitsString As String
@@ -272,9 +272,9 @@ Public Class SetupButtonsForm
             Pressure2StatusString = "Disabled"
         End If
         If BarrierInUse = True Then
-            BarrieOnOffString = "YES"
+            BarrierOnOffString = "YES"
         Else
-            BarrieOnOffString = "NO"
+            BarrierOnOffString = "NO"
         End If
         If EncoderDir = True Then
             EncoderDirString = "Default"
